@@ -121,6 +121,7 @@ Partial Class CysabexMidiWindows
         '
         'timer1
         '
+        Me.timer1.Enabled = True
         Me.timer1.Interval = 10000
         '
         'timer2
