@@ -37,6 +37,11 @@ Partial Public Class CysabexSuperWindow
         End If
     End Sub
 
+    Private Sub MyReSize_MV(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles MyReSize.MouseMove
+        Dim Button As Short = e.Button \ &H100000
+        Call ReSizeWindow(Button, e.Y)
+    End Sub
+
     Private Sub Label1_MV(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Label1.MouseMove
         Label1.ForeColor = Color.CornflowerBlue
     End Sub
@@ -60,6 +65,14 @@ Partial Public Class CysabexSuperWindow
         End If
     End Sub
 
+    Private Sub ReSizeWindow(ByVal Button As Short, ByVal Y As Integer)
+        If Button = 1 Then
+            ' The grip moves down with the bottom edge, so each move adds only the offset from
+            ' the grab point; the height never drops below 200.
+            Me.Height = Math.Max(200, Me.Height + (Y - CurrY))
+        End If
+    End Sub
+
     ''' <summary>
     ''' When True, minimizing also hides the form until Visible is set again.
     ''' </summary>
@@ -73,6 +86,26 @@ Partial Public Class CysabexSuperWindow
                 Me.WindowState = FormWindowState.Minimized
             End If
         End If
+    End Sub
+
+    Private Sub MenuItem1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuItem1.Click
+        Me.WindowState = FormWindowState.Normal
+    End Sub
+
+    Private Sub MenuItem2_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuItem2.Click
+        Me.WindowState = FormWindowState.Minimized
+    End Sub
+
+    Private Sub MenuItem3_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuItem3.Click
+        Me.WindowState = FormWindowState.Maximized
+    End Sub
+
+    Private Sub MenuItem6_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuItem6.Click
+        Me.Visible = False
+    End Sub
+
+    Private Sub MenuItem4_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuItem4.Click
+        Me.Close()
     End Sub
 
 End Class
