@@ -1,6 +1,10 @@
 ' Tests of the three windows, raising on their named controls the events a user's mouse raises.
 Public Class WindowTests
 
+    Public Shared ReadOnly Property EveryWindow As Object()() = {New Object() {GetType(CysabexWindow)}, New Object() {GetType(CysabexSuperWindow)}, New Object() {GetType(CysabexMidiWindows)}}
+    ' The two windows with a resize grip, a title-bar menu and a link label.
+    Public Shared ReadOnly Property FullWindows As Object()() = {New Object() {GetType(CysabexWindow)}, New Object() {GetType(CysabexSuperWindow)}}
+
     Private Shared Function Find(ByVal Form As Form, ByVal Name As String) As Control
         Return Form.Controls.Find(Name, True)(0)
     End Function
@@ -28,10 +32,7 @@ Public Class WindowTests
         Return Done()
     End Function
 
-    <Theory>
-    <InlineData(GetType(CysabexWindow))>
-    <InlineData(GetType(CysabexSuperWindow))>
-    <InlineData(GetType(CysabexMidiWindows))>
+    <Theory, MemberData(NameOf(EveryWindow))>
     Public Sub CaptionShowsInMyText(ByVal Kind As Type)
         Using Form As Form = Activator.CreateInstance(Kind)
             Form.Text = "Caption"
@@ -39,10 +40,7 @@ Public Class WindowTests
         End Using
     End Sub
 
-    <Theory>
-    <InlineData(GetType(CysabexWindow))>
-    <InlineData(GetType(CysabexSuperWindow))>
-    <InlineData(GetType(CysabexMidiWindows))>
+    <Theory, MemberData(NameOf(EveryWindow))>
     Public Sub LeftDragOnTitleBarMovesWindowByOffset(ByVal Kind As Type)
         Using Form As Form = Activator.CreateInstance(Kind)
             Form.Location = New Point(100, 100)
@@ -55,9 +53,7 @@ Public Class WindowTests
         End Using
     End Sub
 
-    <Theory>
-    <InlineData(GetType(CysabexWindow))>
-    <InlineData(GetType(CysabexSuperWindow))>
+    <Theory, MemberData(NameOf(FullWindows))>
     Public Sub LeftDragOnGripResizesHeightNeverBelow200(ByVal Kind As Type)
         Using Form As Form = Activator.CreateInstance(Kind)
             Dim Height As Integer = Form.Height
@@ -101,10 +97,7 @@ Public Class WindowTests
         End Using
     End Sub
 
-    <Theory>
-    <InlineData(GetType(CysabexWindow))>
-    <InlineData(GetType(CysabexSuperWindow))>
-    <InlineData(GetType(CysabexMidiWindows))>
+    <Theory, MemberData(NameOf(EveryWindow))>
     Public Sub CloseButtonAndIconDoubleClickClose(ByVal Kind As Type)
         Dim Form As Form = Activator.CreateInstance(Kind)
         Form.Show()
@@ -116,9 +109,7 @@ Public Class WindowTests
         Assert.True(Form.IsDisposed)
     End Sub
 
-    <Theory>
-    <InlineData(GetType(CysabexWindow))>
-    <InlineData(GetType(CysabexSuperWindow))>
+    <Theory, MemberData(NameOf(FullWindows))>
     Public Sub MenuItemsDoWhatTheySay(ByVal Kind As Type)
         Dim Form As Object = Activator.CreateInstance(Kind)
         Form.MenuItem3.PerformClick()
@@ -143,9 +134,7 @@ Public Class WindowTests
         End Using
     End Sub
 
-    <Theory>
-    <InlineData(GetType(CysabexWindow))>
-    <InlineData(GetType(CysabexSuperWindow))>
+    <Theory, MemberData(NameOf(FullWindows))>
     Public Sub LinkLabelTurnsBlueOnHoverAndBlackOnLeave(ByVal Kind As Type)
         Using Form As Form = Activator.CreateInstance(Kind)
             Dim Label As Control = Find(Form, "Label1")
@@ -156,23 +145,25 @@ Public Class WindowTests
         End Using
     End Sub
 
-    <Fact>
-    Public Sub PopupSlidesOffTheScreenAndCloses()
+    ' Shows a popup whose slide starts after a tenth of a second instead of ten.
+    Private Shared Function ShowPopupAt(ByVal Top As Integer) As CysabexMidiWindows
         Dim Popup As New CysabexMidiWindows()
         Popup.timer1.Interval = 100
         Popup.StartPosition = FormStartPosition.Manual
-        Popup.Location = New Point(0, Screen.PrimaryScreen.Bounds.Height - 5)
+        Popup.Location = New Point(0, Top)
         Popup.Show()
+        Return Popup
+    End Function
+
+    <Fact>
+    Public Sub PopupSlidesOffTheScreenAndCloses()
+        Dim Popup As CysabexMidiWindows = ShowPopupAt(Screen.PrimaryScreen.Bounds.Height - 5)
         Assert.True(PumpUntil(Function() Popup.IsDisposed, 10))
     End Sub
 
     <Fact>
     Public Sub DragDuringSlideStopsIt()
-        Using Popup As New CysabexMidiWindows()
-            Popup.timer1.Interval = 100
-            Popup.StartPosition = FormStartPosition.Manual
-            Popup.Location = New Point(0, 300)
-            Popup.Show()
+        Using Popup As CysabexMidiWindows = ShowPopupAt(300)
             Assert.True(PumpUntil(Function() Popup.Top > 300, 10))
             Dim Bar As Control = Find(Popup, "MyWTop")
             Mouse(Bar, "MouseDown", MouseButtons.Left, 10, 5)
