@@ -39,15 +39,15 @@ Public Class CysabexMidiWindows
     End Sub
 
     Private Sub MyWTop_MD(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles MyWTop.MouseDown
-        Dim Button As Short = e.Button \ &H100000
+        Dim Button As Short = e.Button \ MouseButtons.Left
         CurrX = e.X
         CurrY = e.Y
     End Sub
 
     Private Sub MyWTop_MV(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles MyWTop.MouseMove
-        ' MouseButtons.Left is &H100000, so this yields 1 only while the left button alone is
-        ' held; left plus right (&H300000) yields 3 and does not drag.
-        Dim Button As Short = e.Button \ &H100000
+        ' Dividing by MouseButtons.Left yields 1 only while the left button alone is held; left
+        ' plus right yields 3 and does not drag.
+        Dim Button As Short = e.Button \ MouseButtons.Left
         If Button = 1 Then
             DragWindow(Button, e.X, e.Y)
         End If

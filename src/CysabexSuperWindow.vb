@@ -23,22 +23,21 @@ Partial Public Class CysabexSuperWindow
     End Sub
 
     Private Sub MyWTop_MD(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles MyReSize.MouseDown, MyWTop.MouseDown
-        ' MouseButtons.Left is &H100000, so this division gives 1 for left alone, 2 for right, 3
-        ' for both.
-        Dim Button As Short = e.Button \ &H100000
+        ' Dividing by MouseButtons.Left gives 1 for left alone, 2 for right, 3 for both.
+        Dim Button As Short = e.Button \ MouseButtons.Left
         ' Grab point in the pressed control's own coordinates.
         CurrX = e.X
         CurrY = e.Y
     End Sub
     Private Sub MyWTop_MV(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles MyWTop.MouseMove
-        Dim Button As Short = e.Button \ &H100000
+        Dim Button As Short = e.Button \ MouseButtons.Left
         If Button = 1 Then
             Call DragWindow(Button, e.X, e.Y)
         End If
     End Sub
 
     Private Sub MyReSize_MV(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles MyReSize.MouseMove
-        Dim Button As Short = e.Button \ &H100000
+        Dim Button As Short = e.Button \ MouseButtons.Left
         Call ReSizeWindow(Button, e.Y)
     End Sub
 
@@ -51,7 +50,7 @@ Partial Public Class CysabexSuperWindow
     End Sub
 
     Private Sub MyWClose_MD(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles MyWClose.MouseDown
-        If e.Button = &H100000 Then
+        If e.Button = MouseButtons.Left Then
             Me.Close()
         End If
     End Sub
@@ -78,7 +77,7 @@ Partial Public Class CysabexSuperWindow
     ''' </summary>
     Public YnHide As Boolean = False
     Private Sub MyWMins_MD(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles MyWMins.MouseDown
-        If e.Button = &H100000 Then
+        If e.Button = MouseButtons.Left Then
             If YnHide Then
                 Me.WindowState = FormWindowState.Minimized
                 Me.Visible = False

@@ -40,9 +40,9 @@ Public Class CysabexWindow
     End Sub
 
     Private Sub MyWTop_MD(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles MyWTop.MouseDown, MyReSize.MouseDown
-        ' MouseButtons.Left is &H100000, so dividing gives 1 for the left button alone, 2 for
-        ' right alone and 3 for both.
-        Dim Button As Short = e.Button \ &H100000
+        ' Dividing by MouseButtons.Left gives 1 for the left button alone, 2 for right alone and 3
+        ' for both.
+        Dim Button As Short = e.Button \ MouseButtons.Left
         ' The title bar and the resize grip share this press point, so each drag uses whichever
         ' was pressed last.
         Me.CurrX = e.X  '当按下鼠标是所在的位置
@@ -50,13 +50,13 @@ Public Class CysabexWindow
     End Sub
 
     Private Sub MyReSize_MV(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles MyReSize.MouseMove
-        Dim Button As Short = e.Button \ &H100000 '返回按下的鼠标键
+        Dim Button As Short = e.Button \ MouseButtons.Left '返回按下的鼠标键
         ReSizeWindow(Button, e.Y)
     End Sub
 
     Private Sub MyWTop_MV(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles MyWTop.MouseMove
         ' Dragging happens only while the left button alone is held.
-        Dim Button As Short = e.Button \ &H100000 '返回按下的鼠标键
+        Dim Button As Short = e.Button \ MouseButtons.Left '返回按下的鼠标键
         If Button = 1 Then
             DragWindow(Button, e.X, e.Y)
         End If
@@ -74,7 +74,7 @@ Public Class CysabexWindow
     End Sub
 
     Private Sub MyWMins_MD(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles MyWMins.MouseDown
-        If e.Button = &H100000 Then
+        If e.Button = MouseButtons.Left Then
             If Me.YnHide Then
                 Me.WindowState = FormWindowState.Minimized
                 Me.Visible = False
@@ -85,7 +85,7 @@ Public Class CysabexWindow
     End Sub
 
     Private Sub MyWMaxs_MD(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles MyWMaxs.MouseDown
-        If e.Button = &H100000 Then '当按下鼠标左键时
+        If e.Button = MouseButtons.Left Then '当按下鼠标左键时
             If Me.WindowState = FormWindowState.Maximized Then
                 Me.WindowState = FormWindowState.Normal
             Else
@@ -95,7 +95,7 @@ Public Class CysabexWindow
     End Sub
 
     Private Sub MyWClose_MD(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles MyWClose.MouseDown
-        If e.Button = &H100000 Then
+        If e.Button = MouseButtons.Left Then
             Me.Close()
         End If
     End Sub
@@ -139,7 +139,7 @@ Public Class CysabexWindow
     End Sub
 
     Private Sub Label1_MD(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Label1.MouseDown
-        If e.Button = &H100000 Then
+        If e.Button = MouseButtons.Left Then
             ' If the mail client fails to start, the error is swallowed and the click does
             ' nothing.
             Try
