@@ -39,7 +39,6 @@ Public Class CysabexMidiWindows
     End Sub
 
     Private Sub MyWTop_MD(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles MyWTop.MouseDown
-        Dim Button As Short = e.Button \ MouseButtons.Left
         CurrX = e.X
         CurrY = e.Y
     End Sub

@@ -23,8 +23,6 @@ Partial Public Class CysabexSuperWindow
     End Sub
 
     Private Sub MyWTop_MD(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles MyReSize.MouseDown, MyWTop.MouseDown
-        ' Dividing by MouseButtons.Left gives 1 for left alone, 2 for right, 3 for both.
-        Dim Button As Short = e.Button \ MouseButtons.Left
         ' Grab point in the pressed control's own coordinates.
         CurrX = e.X
         CurrY = e.Y

@@ -40,9 +40,6 @@ Public Class CysabexWindow
     End Sub
 
     Private Sub MyWTop_MD(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles MyWTop.MouseDown, MyReSize.MouseDown
-        ' Dividing by MouseButtons.Left gives 1 for the left button alone, 2 for right alone and 3
-        ' for both.
-        Dim Button As Short = e.Button \ MouseButtons.Left
         ' The title bar and the resize grip share this press point, so each drag uses whichever
         ' was pressed last.
         Me.CurrX = e.X  '当按下鼠标是所在的位置
