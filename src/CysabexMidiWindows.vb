@@ -29,11 +29,9 @@ Public Class CysabexMidiWindows
     ''' Moves one pixel per 30 ms tick, about 33 pixels a second.
     ''' </summary>
     Private Sub timer2_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles timer2.Tick
-        Dim NewY As Integer = Me.Location.Y
-        Dim Move As Integer = 0
-        Move = NewY + 1
-        Me.Location = New System.Drawing.Point(Me.Location.X, Move)
-        If Move = System.Windows.Forms.Screen.PrimaryScreen.Bounds.Height Then
+        Dim NewY As Integer = Me.Location.Y + 1
+        Me.Location = New System.Drawing.Point(Me.Location.X, NewY)
+        If NewY = System.Windows.Forms.Screen.PrimaryScreen.Bounds.Height Then
             Me.Close()
         End If
     End Sub
